@@ -100,6 +100,7 @@ Public Class Migrador
             Me.DSMigrador.Merge(New DBF(Me.txtCarpeta.Text).GetInfo("F_PRO"))
             Me.DSMigrador.Merge(New DBF(Me.txtCarpeta.Text).GetInfo("F_FTE"))
             Me.DSMigrador.Merge(New DBF(Me.txtCarpeta.Text).GetInfo("F_LTA"))
+            Me.DSMigrador.Merge(New DBF(Me.txtCarpeta.Text).GetInfo("F_POS"))
 
 
             Me.dgvRubros.DataSource = Me.DSMigrador.Tables("F_SEC")
@@ -118,6 +119,7 @@ Public Class Migrador
             Me.tssRegistrosClientes.Text = (Me.dgvClientes.RowCount - 1).ToString & " Registros"
             Me.tssRegistrosProveedores.Text = (Me.dgvProveedores.RowCount - 1).ToString & " Registros"
             Me.tssRegistrosListaPrecio.Text = (Me.dgvListaPrecio.RowCount - 1).ToString & " Registros"
+            Me.ToolStripStatusLabel3.Text = (Me.dgvMarca.RowCount - 1).ToString & " Registros"
 
             ' Migration only becomes available after a load finishes without error.
             Me.btnMigrarDatos.Enabled = True
