@@ -3,8 +3,8 @@ Imports System.Data.OleDb
 
 Public Class Migrador
 
-    Dim myConnection As Data.Common.DbConnection
-    Dim myProvider As Data.Common.DbProviderFactory
+    Dim myProvider As Data.Common.DbProviderFactory = Data.Common.DbProviderFactories.GetFactory("System.Data.SqlClient")
+    Dim myConnection As Data.Common.DbConnection = myProvider.CreateConnection
     Dim myTransaction As Data.Common.DbTransaction
     Dim myCommand As Data.Common.DbCommand
     Dim myCommandSQL As Data.Common.DbCommand
@@ -138,6 +138,7 @@ Public Class Migrador
         Try
             'Verificar Estado de la conexión
             If (myConnection.State <> ConnectionState.Open) Then
+                myConnection.ConnectionString = GetCadenaFinal()
                 myConnection.Open()
             End If
             'crear Objeto Adapter y Command
@@ -180,6 +181,7 @@ Public Class Migrador
         Try
             'Verificar Estado de la Conexión
             If (myConnection.State <> ConnectionState.Open) Then
+                myConnection.ConnectionString = GetCadenaFinal()
                 myConnection.Open()
             End If
             'Crear objetos Command,DataApater,DataSet
