@@ -77,23 +77,16 @@ Public Class SQLDestino
                             End Sub)
 
         If frm.rdbProductosYRelacionados.Checked Then
-            Try
-                myConnection.Open()
-                For Each lista As DataRow In dtListaPrecio.Rows
-                    Ejecutar("INSERT INTO ListasPrecios (Descripcion, Margen, IdListaPrecioAnterior) VALUES (@Descripcion, @Margen, @IdListaPrecioAnterior)", _
-                             "@Descripcion", lista("DESLTA"), "@Margen", lista("MARLTA"), "@IdListaPrecioAnterior", lista("CODLTA"))
-                Next
-                For Each fila As DataRow In dtProductos.Rows
-                    For Each lista As DataRow In dtListaPrecio.Rows
-                        Ejecutar("INSERT INTO ProductosPrecios (idProducto, idListaPrecio, Precio) VALUES (@idProducto, @idListaPrecio, @Precio)", _
-                                 "@idProducto", GetId("SELECT idProducto FROM Productos WHERE IdProductoAnterior = @codigo", fila("CODART"), DBNull.Value), _
-                                 "@idListaPrecio", GetId("SELECT idListaPrecio FROM ListasPrecios WHERE IdListaPrecioAnterior = @codigo", lista("CODLTA"), DBNull.Value), _
-                                 "@Precio", Math.Round(CDbl(fila("PCOART")) * (1 + CDbl(lista("MARLTA")) / 100), 2))
-                    Next
-                Next
-            Finally
-                myConnection.Close()
-            End Try
+            Migrar(dtListaPrecio, Sub(lista) Ejecutar("INSERT INTO ListasPrecios (Descripcion, Margen, IdListaPrecioAnterior) VALUES (@Descripcion, @Margen, @IdListaPrecioAnterior)", _
+                                                      "@Descripcion", lista("DESLTA"), "@Margen", lista("MARLTA"), "@IdListaPrecioAnterior", lista("CODLTA")))
+            Migrar(dtProductos, Sub(fila)
+                                    For Each lista As DataRow In dtListaPrecio.Rows
+                                        Ejecutar("INSERT INTO ProductosPrecios (idProducto, idListaPrecio, Precio) VALUES (@idProducto, @idListaPrecio, @Precio)", _
+                                                 "@idProducto", GetId("SELECT idProducto FROM Productos WHERE IdProductoAnterior = @codigo", fila("CODART"), DBNull.Value), _
+                                                 "@idListaPrecio", GetId("SELECT idListaPrecio FROM ListasPrecios WHERE IdListaPrecioAnterior = @codigo", lista("CODLTA"), DBNull.Value), _
+                                                 "@Precio", Math.Round(CDbl(fila("PCOART")) * (1 + CDbl(lista("MARLTA")) / 100), 2))
+                                    Next
+                                End Sub)
         End If
     End Sub
 
