@@ -80,9 +80,10 @@ Public Class SQLDestino
             Migrar(dtListaPrecio, Sub(lista) Ejecutar("INSERT INTO ListasPrecios (Descripcion, Margen, IdListaPrecioAnterior) VALUES (@Descripcion, @Margen, @IdListaPrecioAnterior)", _
                                                       "@Descripcion", lista("DESLTA"), "@Margen", lista("MARLTA"), "@IdListaPrecioAnterior", lista("CODLTA")))
             Migrar(dtProductos, Sub(fila)
+                                    Dim idProducto As Object = GetId("SELECT idProducto FROM Productos WHERE IdProductoAnterior = @codigo", fila("CODART"), DBNull.Value)
                                     For Each lista As DataRow In dtListaPrecio.Rows
                                         Ejecutar("INSERT INTO ProductosPrecios (idProducto, idListaPrecio, Precio) VALUES (@idProducto, @idListaPrecio, @Precio)", _
-                                                 "@idProducto", GetId("SELECT idProducto FROM Productos WHERE IdProductoAnterior = @codigo", fila("CODART"), DBNull.Value), _
+                                                 "@idProducto", idProducto, _
                                                  "@idListaPrecio", GetId("SELECT idListaPrecio FROM ListasPrecios WHERE IdListaPrecioAnterior = @codigo", lista("CODLTA"), DBNull.Value), _
                                                  "@Precio", Math.Round(CDbl(fila("PCOART")) * (1 + CDbl(lista("MARLTA")) / 100), 2))
                                     Next
