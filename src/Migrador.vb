@@ -143,7 +143,7 @@ Public Class Migrador
             End If
             'crear Objeto Adapter y Command
             Dim myAdapter As Data.Common.DbDataAdapter = myProvider.CreateDataAdapter
-            myCommand = myProvider.CreateCommand
+            If myCommand Is Nothing Then myCommand = myProvider.CreateCommand
             Dim myDataSet As New Data.DataSet
             'Asignar conexion a command
             myCommand.Connection = myConnection
@@ -160,6 +160,8 @@ Public Class Migrador
         Catch ex As Exception
             Throw ex
         Finally
+            ' The next statement starts with a new command and the parameters loaded for it alone.
+            myCommand = Nothing
         End Try
     End Sub
     Public Sub LoadParameter(ByVal name As String, ByVal direction As ParameterDirection, ByVal type As Data.DbType, ByVal value As Object)
@@ -174,6 +176,7 @@ Public Class Migrador
         End If
         oParameter.Value = value
         'Añadir parametro al comando
+        If myCommand Is Nothing Then myCommand = myProvider.CreateCommand
         myCommand.Parameters.Add(oParameter)
     End Sub
     Public Function GetDataTable(ByVal query As String) As DataTable
@@ -186,7 +189,7 @@ Public Class Migrador
             End If
             'Crear objetos Command,DataApater,DataSet
             Dim myAdapter As Data.Common.DbDataAdapter = myProvider.CreateDataAdapter
-            myCommand = myProvider.CreateCommand
+            If myCommand Is Nothing Then myCommand = myProvider.CreateCommand
             Dim myDataSet As New Data.DataSet
             'Asignar Conexión a Command
             myCommand.Connection = myConnection
@@ -205,6 +208,7 @@ Public Class Migrador
         Finally
             'cerrar conexión
             myConnection.Close()
+            myCommand = Nothing
         End Try
         Return dt
     End Function

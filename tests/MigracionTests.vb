@@ -106,6 +106,19 @@ Public Class MigracionTests
     End Sub
 
     <Fact>
+    Public Sub ExecuteYGetDataTableCorrenConLosParametrosCargadosAntes()
+        Using frm As Migrador = NuevoMigrador()
+            For Each descripcion As String In {"Perros", "Gatos"}
+                frm.LoadParameter("@Descripcion", ParameterDirection.Input, DbType.String, descripcion)
+                frm.Execute("INSERT INTO Rubros (Descripcion) VALUES (@Descripcion)", CommandType.Text)
+            Next
+            frm.LoadParameter("@Descripcion", ParameterDirection.Input, DbType.String, "Gatos")
+            Assert.Equal({"3"}, Filas(frm, "SELECT idRubro FROM Rubros WHERE Descripcion = @Descripcion"))
+            Assert.Equal({"Migrador", "Perros", "Gatos"}, Filas(frm, "SELECT Descripcion FROM Rubros"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaClaveEquivocadaTerminaEnSqlException()
         Using frm As Migrador = NuevoMigrador(Archivo)
             frm.txtClave.Text = "equivocada"
