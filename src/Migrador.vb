@@ -290,7 +290,8 @@ Public Class Migrador
             Me.btnMigrarDatos.Enabled = False
             Me.lblListasPrecios.Visible = True
         Else
-            Me.btnMigrarDatos.Enabled = True
+            ' The other tabs can migrate once a load has filled the grids.
+            Me.btnMigrarDatos.Enabled = Me.dgvRubros.DataSource IsNot Nothing
             Me.lblListasPrecios.Visible = False
         End If
     End Sub
