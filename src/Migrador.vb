@@ -141,10 +141,8 @@ Public Class Migrador
                 myConnection.ConnectionString = GetCadenaFinal()
                 myConnection.Open()
             End If
-            'crear Objeto Adapter y Command
-            Dim myAdapter As Data.Common.DbDataAdapter = myProvider.CreateDataAdapter
+            'crear Objeto Command
             If myCommand Is Nothing Then myCommand = myProvider.CreateCommand
-            Dim myDataSet As New Data.DataSet
             'Asignar conexion a command
             myCommand.Connection = myConnection
             'Si existe transacción asignarla a command
@@ -154,9 +152,7 @@ Public Class Migrador
             'Asignar tipo de comando
             myCommand.CommandType = type
             myCommand.CommandText = sp
-            Dim row As Integer
-            row = myCommand.ExecuteNonQuery
-            Dim resultado As String = ""
+            myCommand.ExecuteNonQuery()
         Catch ex As Exception
             Throw ex
         Finally
