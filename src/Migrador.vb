@@ -16,31 +16,31 @@ Public Class Migrador
 
         ' Everything below works on a copy of the current culture, so only the number and date
         ' formats change and the rest of the user's culture stays.
-        Dim sOriginalCultureInfo As System.Globalization.CultureInfo = _
+        Dim sNewCultureInfo As System.Globalization.CultureInfo = _
             System.Globalization.CultureInfo.CurrentCulture.Clone
-        Dim sNewNumberFormatInfon As System.Globalization.NumberFormatInfo = _
+        Dim sNewNumberFormatInfo As System.Globalization.NumberFormatInfo = _
             New System.Globalization.CultureInfo( _
                 System.Globalization.CultureInfo.CurrentCulture.ToString, _
                         False).NumberFormat
         ' Numbers then format and parse with "." for decimals and "," for groups, whatever the
         ' regional settings are. For example, 1234.5 with "N" gives "1,234.50", never "1.234,50".
-        sNewNumberFormatInfon.NumberDecimalSeparator = "."
-        sNewNumberFormatInfon.NumberGroupSeparator = ","
-        sNewNumberFormatInfon.NumberDecimalDigits = 2
-        sNewNumberFormatInfon.CurrencyDecimalDigits = 2
-        sNewNumberFormatInfon.CurrencyDecimalSeparator = "."
-        sNewNumberFormatInfon.CurrencyGroupSeparator = ","
-        sOriginalCultureInfo.NumberFormat = sNewNumberFormatInfon
+        sNewNumberFormatInfo.NumberDecimalSeparator = "."
+        sNewNumberFormatInfo.NumberGroupSeparator = ","
+        sNewNumberFormatInfo.NumberDecimalDigits = 2
+        sNewNumberFormatInfo.CurrencyDecimalDigits = 2
+        sNewNumberFormatInfo.CurrencyDecimalSeparator = "."
+        sNewNumberFormatInfo.CurrencyGroupSeparator = ","
+        sNewCultureInfo.NumberFormat = sNewNumberFormatInfo
 
         'Para darles formato de Fecha y Hora
-        sOriginalCultureInfo.DateTimeFormat.DateSeparator = "/"
+        sNewCultureInfo.DateTimeFormat.DateSeparator = "/"
         ' Dates likewise come out as 31/12/2020, and times use the 24-hour clock.
-        sOriginalCultureInfo.DateTimeFormat.ShortDatePattern = "dd/MM/yyyy"
-        sOriginalCultureInfo.DateTimeFormat.ShortTimePattern = "HH:mm:ss"
+        sNewCultureInfo.DateTimeFormat.ShortDatePattern = "dd/MM/yyyy"
+        sNewCultureInfo.DateTimeFormat.ShortTimePattern = "HH:mm:ss"
 
         ' This is set on the UI thread, so every later conversion on that thread uses these
         ' formats, both in this form and in the classes it calls.
-        System.Threading.Thread.CurrentThread.CurrentCulture = sOriginalCultureInfo
+        System.Threading.Thread.CurrentThread.CurrentCulture = sNewCultureInfo
 
         My.Forms.SplashScreen1.Show()
         My.Forms.SplashScreen1.Refresh()
