@@ -26,21 +26,21 @@ Partial Class Migrador
         Me.tbcPrincipal = New System.Windows.Forms.TabControl
         Me.tbpRubros = New System.Windows.Forms.TabPage
         Me.stsEstadoRubros = New System.Windows.Forms.StatusStrip
-        Me.tssInfoMarcas = New System.Windows.Forms.ToolStripStatusLabel
-        Me.tspBarraMarcas = New System.Windows.Forms.ToolStripProgressBar
+        Me.tssInfoRubros = New System.Windows.Forms.ToolStripStatusLabel
+        Me.tspBarraRubros = New System.Windows.Forms.ToolStripProgressBar
         Me.tssRegistrosRubros = New System.Windows.Forms.ToolStripStatusLabel
         Me.dgvRubros = New System.Windows.Forms.DataGridView
         Me.tbpSubRubro = New System.Windows.Forms.TabPage
         Me.stsEstadoSubRubros = New System.Windows.Forms.StatusStrip
-        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel
-        Me.ToolStripProgressBar1 = New System.Windows.Forms.ToolStripProgressBar
+        Me.tssInfoSubRubros = New System.Windows.Forms.ToolStripStatusLabel
+        Me.tspBarraSubRubros = New System.Windows.Forms.ToolStripProgressBar
         Me.tssRegistrosSubRubros = New System.Windows.Forms.ToolStripStatusLabel
         Me.dgvSubRubros = New System.Windows.Forms.DataGridView
         Me.tbpMarca = New System.Windows.Forms.TabPage
         Me.stsEstadoMarca = New System.Windows.Forms.StatusStrip
-        Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel
+        Me.tssInfoMarca = New System.Windows.Forms.ToolStripStatusLabel
         Me.tspBarraMarca = New System.Windows.Forms.ToolStripProgressBar
-        Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel
+        Me.tssRegistrosMarca = New System.Windows.Forms.ToolStripStatusLabel
         Me.dgvMarca = New System.Windows.Forms.DataGridView
         Me.tbpProductos = New System.Windows.Forms.TabPage
         Me.rdbProductosSoloTamaniosKG = New System.Windows.Forms.RadioButton
@@ -54,7 +54,7 @@ Partial Class Migrador
         Me.dgvProductos = New System.Windows.Forms.DataGridView
         Me.tbpListaPrecio = New System.Windows.Forms.TabPage
         Me.stsEstadoListaPrecio = New System.Windows.Forms.StatusStrip
-        Me.ToolStripStatusLabel4 = New System.Windows.Forms.ToolStripStatusLabel
+        Me.tssInfoListaPrecio = New System.Windows.Forms.ToolStripStatusLabel
         Me.tspBarraListaPrecio = New System.Windows.Forms.ToolStripProgressBar
         Me.tssRegistrosListaPrecio = New System.Windows.Forms.ToolStripStatusLabel
         Me.dgvListaPrecio = New System.Windows.Forms.DataGridView
@@ -178,25 +178,25 @@ Partial Class Migrador
         'stsEstadoRubros
         '
         Me.stsEstadoRubros.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.stsEstadoRubros.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssInfoMarcas, Me.tspBarraMarcas, Me.tssRegistrosRubros})
+        Me.stsEstadoRubros.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssInfoRubros, Me.tspBarraRubros, Me.tssRegistrosRubros})
         Me.stsEstadoRubros.Location = New System.Drawing.Point(0, 348)
         Me.stsEstadoRubros.Name = "stsEstadoRubros"
         Me.stsEstadoRubros.Size = New System.Drawing.Size(725, 22)
         Me.stsEstadoRubros.TabIndex = 10
         Me.stsEstadoRubros.Text = "statusStrip1"
         '
-        'tssInfoMarcas
+        'tssInfoRubros
         '
-        Me.tssInfoMarcas.Name = "tssInfoMarcas"
-        Me.tssInfoMarcas.Size = New System.Drawing.Size(646, 17)
-        Me.tssInfoMarcas.Spring = True
+        Me.tssInfoRubros.Name = "tssInfoRubros"
+        Me.tssInfoRubros.Size = New System.Drawing.Size(646, 17)
+        Me.tssInfoRubros.Spring = True
         '
-        'tspBarraMarcas
+        'tspBarraRubros
         '
-        Me.tspBarraMarcas.Name = "tspBarraMarcas"
-        Me.tspBarraMarcas.Size = New System.Drawing.Size(100, 24)
-        Me.tspBarraMarcas.Style = System.Windows.Forms.ProgressBarStyle.Continuous
-        Me.tspBarraMarcas.Visible = False
+        Me.tspBarraRubros.Name = "tspBarraRubros"
+        Me.tspBarraRubros.Size = New System.Drawing.Size(100, 24)
+        Me.tspBarraRubros.Style = System.Windows.Forms.ProgressBarStyle.Continuous
+        Me.tspBarraRubros.Visible = False
         '
         'tssRegistrosRubros
         '
@@ -228,25 +228,25 @@ Partial Class Migrador
         'stsEstadoSubRubros
         '
         Me.stsEstadoSubRubros.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.stsEstadoSubRubros.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.ToolStripProgressBar1, Me.tssRegistrosSubRubros})
+        Me.stsEstadoSubRubros.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssInfoSubRubros, Me.tspBarraSubRubros, Me.tssRegistrosSubRubros})
         Me.stsEstadoSubRubros.Location = New System.Drawing.Point(3, 345)
         Me.stsEstadoSubRubros.Name = "stsEstadoSubRubros"
         Me.stsEstadoSubRubros.Size = New System.Drawing.Size(719, 22)
         Me.stsEstadoSubRubros.TabIndex = 11
         Me.stsEstadoSubRubros.Text = "statusStrip1"
         '
-        'ToolStripStatusLabel1
+        'tssInfoSubRubros
         '
-        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
-        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(640, 17)
-        Me.ToolStripStatusLabel1.Spring = True
+        Me.tssInfoSubRubros.Name = "tssInfoSubRubros"
+        Me.tssInfoSubRubros.Size = New System.Drawing.Size(640, 17)
+        Me.tssInfoSubRubros.Spring = True
         '
-        'ToolStripProgressBar1
+        'tspBarraSubRubros
         '
-        Me.ToolStripProgressBar1.Name = "ToolStripProgressBar1"
-        Me.ToolStripProgressBar1.Size = New System.Drawing.Size(100, 24)
-        Me.ToolStripProgressBar1.Style = System.Windows.Forms.ProgressBarStyle.Continuous
-        Me.ToolStripProgressBar1.Visible = False
+        Me.tspBarraSubRubros.Name = "tspBarraSubRubros"
+        Me.tspBarraSubRubros.Size = New System.Drawing.Size(100, 24)
+        Me.tspBarraSubRubros.Style = System.Windows.Forms.ProgressBarStyle.Continuous
+        Me.tspBarraSubRubros.Visible = False
         '
         'tssRegistrosSubRubros
         '
@@ -278,18 +278,18 @@ Partial Class Migrador
         'stsEstadoMarca
         '
         Me.stsEstadoMarca.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.stsEstadoMarca.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel2, Me.tspBarraMarca, Me.ToolStripStatusLabel3})
+        Me.stsEstadoMarca.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssInfoMarca, Me.tspBarraMarca, Me.tssRegistrosMarca})
         Me.stsEstadoMarca.Location = New System.Drawing.Point(3, 345)
         Me.stsEstadoMarca.Name = "stsEstadoMarca"
         Me.stsEstadoMarca.Size = New System.Drawing.Size(719, 22)
         Me.stsEstadoMarca.TabIndex = 11
         Me.stsEstadoMarca.Text = "statusStrip1"
         '
-        'ToolStripStatusLabel2
+        'tssInfoMarca
         '
-        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
-        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(640, 17)
-        Me.ToolStripStatusLabel2.Spring = True
+        Me.tssInfoMarca.Name = "tssInfoMarca"
+        Me.tssInfoMarca.Size = New System.Drawing.Size(640, 17)
+        Me.tssInfoMarca.Spring = True
         '
         'tspBarraMarca
         '
@@ -298,11 +298,11 @@ Partial Class Migrador
         Me.tspBarraMarca.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.tspBarraMarca.Visible = False
         '
-        'ToolStripStatusLabel3
+        'tssRegistrosMarca
         '
-        Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
-        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(64, 17)
-        Me.ToolStripStatusLabel3.Text = "0 Registros"
+        Me.tssRegistrosMarca.Name = "tssRegistrosMarca"
+        Me.tssRegistrosMarca.Size = New System.Drawing.Size(64, 17)
+        Me.tssRegistrosMarca.Text = "0 Registros"
         '
         'dgvMarca
         '
@@ -423,18 +423,18 @@ Partial Class Migrador
         'stsEstadoListaPrecio
         '
         Me.stsEstadoListaPrecio.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.stsEstadoListaPrecio.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel4, Me.tspBarraListaPrecio, Me.tssRegistrosListaPrecio})
+        Me.stsEstadoListaPrecio.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tssInfoListaPrecio, Me.tspBarraListaPrecio, Me.tssRegistrosListaPrecio})
         Me.stsEstadoListaPrecio.Location = New System.Drawing.Point(3, 345)
         Me.stsEstadoListaPrecio.Name = "stsEstadoListaPrecio"
         Me.stsEstadoListaPrecio.Size = New System.Drawing.Size(719, 22)
         Me.stsEstadoListaPrecio.TabIndex = 10
         Me.stsEstadoListaPrecio.Text = "statusStrip1"
         '
-        'ToolStripStatusLabel4
+        'tssInfoListaPrecio
         '
-        Me.ToolStripStatusLabel4.Name = "ToolStripStatusLabel4"
-        Me.ToolStripStatusLabel4.Size = New System.Drawing.Size(640, 17)
-        Me.ToolStripStatusLabel4.Spring = True
+        Me.tssInfoListaPrecio.Name = "tssInfoListaPrecio"
+        Me.tssInfoListaPrecio.Size = New System.Drawing.Size(640, 17)
+        Me.tssInfoListaPrecio.Spring = True
         '
         'tspBarraListaPrecio
         '
@@ -1096,8 +1096,8 @@ Partial Class Migrador
     Friend WithEvents dgvClientes As System.Windows.Forms.DataGridView
     Friend WithEvents dgvProveedores As System.Windows.Forms.DataGridView
     Protected Friend WithEvents stsEstadoRubros As System.Windows.Forms.StatusStrip
-    Protected Friend WithEvents tssInfoMarcas As System.Windows.Forms.ToolStripStatusLabel
-    Protected Friend WithEvents tspBarraMarcas As System.Windows.Forms.ToolStripProgressBar
+    Protected Friend WithEvents tssInfoRubros As System.Windows.Forms.ToolStripStatusLabel
+    Protected Friend WithEvents tspBarraRubros As System.Windows.Forms.ToolStripProgressBar
     Protected WithEvents tssRegistrosRubros As System.Windows.Forms.ToolStripStatusLabel
     Protected Friend WithEvents stsEstadoLocalidades As System.Windows.Forms.StatusStrip
     Protected Friend WithEvents tssInfoLocalidades As System.Windows.Forms.ToolStripStatusLabel
@@ -1126,19 +1126,19 @@ Partial Class Migrador
     Friend WithEvents tbpSubRubro As System.Windows.Forms.TabPage
     Friend WithEvents dgvSubRubros As System.Windows.Forms.DataGridView
     Protected Friend WithEvents stsEstadoSubRubros As System.Windows.Forms.StatusStrip
-    Protected Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
-    Protected Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Protected Friend WithEvents tssInfoSubRubros As System.Windows.Forms.ToolStripStatusLabel
+    Protected Friend WithEvents tspBarraSubRubros As System.Windows.Forms.ToolStripProgressBar
     Protected WithEvents tssRegistrosSubRubros As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents TxtCarpetaGral As System.Windows.Forms.TextBox
     Friend WithEvents tbpMarca As System.Windows.Forms.TabPage
     Protected Friend WithEvents stsEstadoMarca As System.Windows.Forms.StatusStrip
-    Protected Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Protected Friend WithEvents tssInfoMarca As System.Windows.Forms.ToolStripStatusLabel
     Protected Friend WithEvents tspBarraMarca As System.Windows.Forms.ToolStripProgressBar
-    Protected WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Protected WithEvents tssRegistrosMarca As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents dgvMarca As System.Windows.Forms.DataGridView
     Friend WithEvents tbpListaPrecio As System.Windows.Forms.TabPage
     Protected Friend WithEvents stsEstadoListaPrecio As System.Windows.Forms.StatusStrip
-    Protected Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Protected Friend WithEvents tssInfoListaPrecio As System.Windows.Forms.ToolStripStatusLabel
     Protected Friend WithEvents tspBarraListaPrecio As System.Windows.Forms.ToolStripProgressBar
     Protected WithEvents tssRegistrosListaPrecio As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents dgvListaPrecio As System.Windows.Forms.DataGridView

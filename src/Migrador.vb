@@ -119,7 +119,7 @@ Public Class Migrador
             Me.tssRegistrosClientes.Text = (Me.dgvClientes.RowCount - 1).ToString & " Registros"
             Me.tssRegistrosProveedores.Text = (Me.dgvProveedores.RowCount - 1).ToString & " Registros"
             Me.tssRegistrosListaPrecio.Text = (Me.dgvListaPrecio.RowCount - 1).ToString & " Registros"
-            Me.ToolStripStatusLabel3.Text = (Me.dgvMarca.RowCount - 1).ToString & " Registros"
+            Me.tssRegistrosMarca.Text = (Me.dgvMarca.RowCount - 1).ToString & " Registros"
 
             ' Migration only becomes available after a load finishes without error.
             Me.btnMigrarDatos.Enabled = True
