@@ -77,14 +77,18 @@ Public Class SQLDestino
                             End Sub)
 
         If frm.rdbProductosYRelacionados.Checked Then
-            Migrar(dtListaPrecio, Sub(lista) Ejecutar("INSERT INTO ListasPrecios (Descripcion, Margen, IdListaPrecioAnterior) VALUES (@Descripcion, @Margen, @IdListaPrecioAnterior)", _
-                                                      "@Descripcion", lista("DESLTA"), "@Margen", lista("MARLTA"), "@IdListaPrecioAnterior", lista("CODLTA")))
+            Dim idListas As New Dictionary(Of DataRow, Object)
+            Migrar(dtListaPrecio, Sub(lista)
+                                      Ejecutar("INSERT INTO ListasPrecios (Descripcion, Margen, IdListaPrecioAnterior) VALUES (@Descripcion, @Margen, @IdListaPrecioAnterior)", _
+                                               "@Descripcion", lista("DESLTA"), "@Margen", lista("MARLTA"), "@IdListaPrecioAnterior", lista("CODLTA"))
+                                      idListas(lista) = GetId("SELECT idListaPrecio FROM ListasPrecios WHERE IdListaPrecioAnterior = @codigo", lista("CODLTA"), DBNull.Value)
+                                  End Sub)
             Migrar(dtProductos, Sub(fila)
                                     Dim idProducto As Object = GetId("SELECT idProducto FROM Productos WHERE IdProductoAnterior = @codigo", fila("CODART"), DBNull.Value)
                                     For Each lista As DataRow In dtListaPrecio.Rows
                                         Ejecutar("INSERT INTO ProductosPrecios (idProducto, idListaPrecio, Precio) VALUES (@idProducto, @idListaPrecio, @Precio)", _
                                                  "@idProducto", idProducto, _
-                                                 "@idListaPrecio", GetId("SELECT idListaPrecio FROM ListasPrecios WHERE IdListaPrecioAnterior = @codigo", lista("CODLTA"), DBNull.Value), _
+                                                 "@idListaPrecio", idListas(lista), _
                                                  "@Precio", Math.Round(CDbl(fila("PCOART")) * (1 + CDbl(lista("MARLTA")) / 100), 2))
                                     Next
                                 End Sub)
